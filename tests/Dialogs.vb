@@ -44,8 +44,24 @@ Module Dialogs
         top.BeginInvoke(a, top)
     End Sub
 
+    ''' <summary>Raises a control's event through its own protected On... method, as input would.</summary>
+    Public Sub Fire(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
     ''' <summary>A left click at (x, y) through the control's own MouseClick path.</summary>
     Public Sub ClickAt(ByVal c As Control, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Fire(c, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
+
+    ''' <summary>Lets the timers run until done() holds; False when 10 seconds pass first.</summary>
+    Public Function Pump(ByVal done As Func(Of Boolean)) As Boolean
+        Dim until = Date.Now.AddSeconds(10)
+        Do Until done()
+            If Date.Now > until Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(1)
+        Loop
+        Return True
+    End Function
 End Module
