@@ -4,5 +4,11 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build Games.sln
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
-MONO_IOMAP=all timeout 900 xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-  tests/bin/Debug/net48/Tests.dll -noappdomain
+# Xvfb writes its display number to the file only once it takes connections.
+ready=$(mktemp)
+Xvfb -displayfd 3 -screen 0 1024x768x24 -nolisten tcp 3>"$ready" 2>/dev/null &
+xvfb=$!
+trap 'kill $xvfb; wait $xvfb || true; rm -f "$ready"' EXIT
+for _ in $(seq 100); do [ -s "$ready" ] && break; sleep 0.1; done
+DISPLAY=:$(cat "$ready") MONO_IOMAP=all timeout 900 mono \
+  "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/Tests.dll -noappdomain
