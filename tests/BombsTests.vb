@@ -54,6 +54,11 @@ Public Class BombsTests
         CType(Peek(f, "BoN"), Integer(,))(0, 0) = bomb
         CType(Peek(f, "BY"), Integer(,))(0, 0) = y
         Fire(f, "OnKeyDown", New KeyEventArgs(Keys.Space))
+        WaitForTheShot(f)
+    End Sub
+
+    ''' <summary>Lets the missile and the bomb it pushes finish moving.</summary>
+    Private Shared Sub WaitForTheShot(ByVal f As Main)
         Assert.True(Pump(Function() Not CBool(Peek(f, "Shot")) AndAlso Not f.Block.Enabled))
     End Sub
 
@@ -272,7 +277,7 @@ Public Class BombsTests
         Poke(f, "MeN", 3)
         CType(Peek(f, "BoN"), Integer(,))(1, 0) = 7
         Fire(f.ShotB, "OnMouseClick", mouse)
-        Assert.True(Pump(Function() Not CBool(Peek(f, "Shot")) AndAlso Not f.Block.Enabled))
+        WaitForTheShot(f)
         Assert.Equal(0, CType(Peek(f, "BoN"), Integer(,))(1, 0))
         Assert.Equal(1, Peek(f, "Score"))
     End Sub
