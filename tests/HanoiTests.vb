@@ -50,6 +50,16 @@ Public Class HanoiTests
         Next
         Assert.False(value.GameExit)
         Assert.Equal("移動回数：0", f.MovingNumber.Text)
+
+        ' A disk held when a new game of 10 starts: nothing is held after it.
+        ClickAt(f, PegX(1), 100)
+        Answer(Reply(DialogResult.Yes), Pick(7))
+        f.スタートSToolStripMenuItem.PerformClick()
+        Fire(f, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 120, 100, 0))
+        ClickAt(f, PegX(0), 100)
+        Assert.False(value.Hold)
+        Assert.Equal(10, value.HoldIndex)
+        Assert.Equal("移動回数：0", f.MovingNumber.Text)
     End Sub
 
     <Fact>

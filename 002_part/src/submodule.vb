@@ -149,6 +149,7 @@ Module submodule
         MN = 0
         ' DiskLimit + 1 marks no held disk. DiskLimit is read only after StartUp closes.
         HoldIndex = DiskLimit + 1
+        Hold = False
         main.MovingNumber.Text = "移動回数：" & MN
         '円盤のセッティング
         Dim i As Short
