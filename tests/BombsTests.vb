@@ -258,12 +258,15 @@ Public Class BombsTests
 
     <Fact>
     Public Sub JoystickButtonsActAsLeftRightSpaceAndH()
-        Dim f = Play()
+        Dim f = Open()
         SetOptions(f, Sub(o)
                           o.CheckBox1.Checked = True
                           o.OK_Button.PerformClick()
                       End Sub)
         Dim mouse = New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+        Fire(f.ShotB, "OnMouseClick", mouse)    ' the opening picture is up
+        Assert.False(f.MMotion.Enabled)
+        Press(f, Keys.Enter)
         Fire(f.RightB, "OnMouseDown", mouse) : HoldForOneStep(f) : Fire(f.RightB, "OnMouseUp", mouse)
         Fire(f.RightB, "OnMouseDown", mouse) : HoldForOneStep(f) : Fire(f.RightB, "OnMouseUp", mouse)
         Fire(f.LeftB, "OnMouseDown", mouse) : HoldForOneStep(f) : Fire(f.LeftB, "OnMouseUp", mouse)
@@ -280,6 +283,15 @@ Public Class BombsTests
         WaitForTheShot(f)
         Assert.Equal(0, CType(Peek(f, "BoN"), Integer(,))(1, 0))
         Assert.Equal(1, Peek(f, "Score"))
+
+        Poke(f, "MeN", 1)
+        CType(Peek(f, "BoN"), Integer(,))(1, 1) = 5
+        Fire(f.ShotB, "OnMouseClick", mouse)
+        Assert.True(Pump(Function() f.Block.Enabled))
+        Fire(f.ShotB, "OnMouseClick", mouse)    ' while the bomb is still being pushed up
+        Assert.False(f.MMotion.Enabled)
+        WaitForTheShot(f)
+        Assert.Equal(80, CType(Peek(f, "BY"), Integer(,))(1, 1))
     End Sub
 
     <Fact>

@@ -247,7 +247,7 @@ Public Class Main
                 Block.Enabled = False
                 AllClearCheck()
             ElseIf BY(X / 20, 1) = 0 And BoN(X / 20, 1) <> 0 Then
-                BY(X / 20, 0) = -20
+                BY(X / 20, 1) = -20
                 Life = Life - 1
                 BoN(X / 20, 1) = 0
                 Bo(X / 20, 1).Visible = False
@@ -434,8 +434,8 @@ Public Class Main
     End Sub
 
     Private Sub ShotB_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ShotB.MouseClick
-        If GameOverC = True Then
-        Else
+        If GameOverC = True Or OC = True Then
+        ElseIf Shot = False And Block.Enabled = False Then
             Shot = True
             KeyCode = 3
             MMotion.Enabled = True
