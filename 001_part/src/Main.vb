@@ -2,7 +2,7 @@ Imports System.Drawing.Drawing2D
 
 Public Class Main
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.アイコン2 'アイコン
 
         ScoreRead(Path)
@@ -16,7 +16,7 @@ Public Class Main
     ''' Clicks are ignored once the game is over. The label is refreshed afterwards because the
     ''' click may have changed Score.
     ''' </summary>
-    Private Sub Form1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseClick 'クリック位置の取得
+    Private Sub Main_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseClick 'クリック位置の取得
         If Gameover Then Return
         ClickCheck(CShort(e.X), CShort(e.Y), HoldOn)
         Moving.Text = "移動回数：" & Score
@@ -32,7 +32,7 @@ Public Class Main
         End If
     End Sub
 
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub Main_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         ' Cross-shaped outline around the 33 holes, with hole centres 35 pixels apart.
         Dim Board As Point() = {New Point(20, 110), New Point(90, 110), New Point(90, 40), _

@@ -17,7 +17,7 @@ Public Class Main
     Dim GameOverC As Boolean = False
     Dim OC As Boolean = True
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub Main_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' OC means the opening picture is up and GameOverC the game-over picture; both block play
         ' input.
@@ -67,12 +67,12 @@ Public Class Main
         End If
     End Sub
 
-    Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub Main_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Timer1.Enabled = False
         KeyCode = 0
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '初期起動時動作
         Icon = My.Resources.Icon2
         VJS.Enabled = False

@@ -72,7 +72,7 @@ Public Class OptionW
     ''' Colours are read back from Main so that pressing OK without edits reapplies the current
     ''' look.
     ''' </summary>
-    Private Sub Dialog1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OptionW_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BC.BackColor = Main.Panel1.BackColor
         BBC.BackColor = Main.BackColor
         SoC.BackColor = Main.ScoreT.ForeColor
