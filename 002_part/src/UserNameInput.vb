@@ -1,14 +1,14 @@
 Public Class UserNameInput
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        ' j is the 1-based rank ClearCheck set; the score file is written only here.
-        UserName(DiskLimit - 2, j - 1) = TextBox1.Text
+        ' Rank is the 1-based rank ClearCheck set; the score file is written only here.
+        UserName(DiskLimit - 2, Rank - 1) = TextBox1.Text
         HighScoreWrite()
         Me.Close()
     End Sub
 
     Private Sub UserNameInput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Select Case j
+        Select Case Rank
             Case 1
                 Result.Text = CStr(DiskLimit + 1) & "Disk  " & vbTab & "1st"
             Case 2

@@ -4,7 +4,7 @@ Module value
     Public BarIndex, DiskLimit As Byte
     Public MyBrush As Brush
     Public Hold As Boolean
-    Public j As Byte
+    Public Rank As Byte
     Public GameExit As Boolean = True
     Public UserName(7, 2) As String
     Public TopScore(7, 2) As Integer

@@ -118,7 +118,7 @@ Module submodule
                 If TopScore(DiskLimit - 2, i) = MN Then
                     Exit For
                 ElseIf TopScore(DiskLimit - 2, i) > MN Or TopScore(DiskLimit - 2, i) = 0 Then
-                    j = i + 1
+                    Rank = i + 1
                     Try    'ランクダウンさせる
                         Dim k As Short
                         ' Copies k to k + 1 from k = 1 back to i, so nothing is overwritten before
@@ -145,7 +145,7 @@ Module submodule
     Public Sub AllReset()
         GameExit = False
         StartUp.ShowDialog()
-        j = 0
+        Rank = 0
         MN = 0
         ' DiskLimit + 1 marks no held disk. DiskLimit is read only after StartUp closes.
         HoldIndex = DiskLimit + 1
