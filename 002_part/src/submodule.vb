@@ -32,22 +32,22 @@ Module submodule
     End Sub
 
     Public Function PushClick(ByVal x As Integer, ByVal y As Integer) As Short   'クリックの位置を比較（ディスクの部分）
-        Dim Control As Short
+        Dim Peg As Short
         ' Column gaps and clicks outside y 50 to 170 return 3.
         If y >= 50 And y <= 170 Then
             If x > 35 And x < 175 Then
-                Control = 0
+                Peg = 0
             ElseIf x > 180 And x < 320 Then
-                Control = 1
+                Peg = 1
             ElseIf x > 325 And x < 465 Then
-                Control = 2
+                Peg = 2
             Else
-                Control = 3
+                Peg = 3
             End If
         Else
-            Control = 3
+            Peg = 3
         End If
-        Return Control
+        Return Peg
     End Function
 
     Public Sub DiskGet(ByVal b As Byte)
