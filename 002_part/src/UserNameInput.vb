@@ -10,11 +10,11 @@ Public Class UserNameInput
     Private Sub UserNameInput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Select Case Rank
             Case 1
-                Result.Text = CStr(DiskLimit + 1) & "Disk  " & vbTab & "1st"
+                Result.Text = DiskLimit + 1 & "Disk  " & vbTab & "1st"
             Case 2
-                Result.Text = CStr(DiskLimit + 1) & "Disk  " & vbTab & "2nd"
+                Result.Text = DiskLimit + 1 & "Disk  " & vbTab & "2nd"
             Case 3
-                Result.Text = CStr(DiskLimit + 1) & "Disk  " & vbTab & "3th"
+                Result.Text = DiskLimit + 1 & "Disk  " & vbTab & "3th"
         End Select
         ' Centres the label after its AutoSize width is set.
         Result.Location = New Point(CInt((ClientSize.Width - Result.Width) / 2), 9)
