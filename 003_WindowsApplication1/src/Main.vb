@@ -107,13 +107,10 @@ Public Class Main
         Panel1.Controls.Add(Misile)
 
         'ランダム生成(自分、Next1,2)
-        R = Int(9 * Rnd() + 1)
         ' Shot numbers from Int(9 * Rnd() + 1) are 1 to 9.
-        MeN = R
-        R = Int(9 * Rnd() + 1)
-        Next1 = R
-        R = Int(9 * Rnd() + 1)
-        Next2 = R
+        MeN = Int(9 * Rnd() + 1)
+        Next1 = Int(9 * Rnd() + 1)
+        Next2 = Int(9 * Rnd() + 1)
 
         '画像判定
         ImageInput(MeN, MyIcon)
@@ -326,8 +323,7 @@ Public Class Main
         MeN = Next1
         Next1 = Next2
         Randomize()
-        R = Int(9 * Rnd() + 1)
-        Next2 = R
+        Next2 = Int(9 * Rnd() + 1)
 
         Call ImageInput(MeN, MyIcon)    '判定
         Call ImageInput(Next1, N1P)
@@ -379,12 +375,9 @@ Public Class Main
         HoldImage.Image = Nothing
 
         'ランダム生成(自分、Next1,2)
-        R = Int(9 * Rnd() + 1)
-        MeN = R
-        R = Int(9 * Rnd() + 1)
-        Next1 = R
-        R = Int(9 * Rnd() + 1)
-        Next2 = R
+        MeN = Int(9 * Rnd() + 1)
+        Next1 = Int(9 * Rnd() + 1)
+        Next2 = Int(9 * Rnd() + 1)
 
         '画像判定
         ImageInput(MeN, MyIcon)
