@@ -3,8 +3,8 @@ Imports Xunit
 Imports WindowsApplication1
 
 ''' <summary>
-''' 003_WindowsApplication1 ("Bobms of A"): each job through Main's keys, buttons, menus and
-''' timers. Main's fields are private, so they are read and arranged by reflection.
+''' 003_WindowsApplication1 ("Bobms of A"): the game played through Main's keys, buttons, menus
+''' and timers. Main's fields are private, so they are read and arranged by reflection.
 ''' </summary>
 Public Class BombsTests
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Answers the modal dialogs that a job opens, so that none is left hanging: each answer, in
+''' Answers the modal dialogs that a test opens, so that none is left hanging: each answer, in
 ''' order, is given to the modal form on top when the poll next finds one. A dialog that finds
 ''' no answer left is closed with Cancel and noted as "UNANSWERED".
 ''' </summary>

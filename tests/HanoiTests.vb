@@ -3,7 +3,7 @@ Imports ハノイの塔
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>002_part (ハノイの塔): each job through main's menus and clicks.</summary>
+''' <summary>002_part (ハノイの塔): the game played through main's menus and clicks.</summary>
 Public Class HanoiTests
     Private Shared ReadOnly PegX() As Integer = {105, 250, 395}
 

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports ソリティア
 
-''' <summary>001_part (ソリティア): each job through GameModule and Main, as the program joins them.</summary>
+''' <summary>001_part (ソリティア): the game played through GameModule and Main, as the program joins them.</summary>
 Public Class SolitaireTests
 
     ''' <summary>A new Main window, as the program opens it, with an empty score book in a temp file.</summary>
